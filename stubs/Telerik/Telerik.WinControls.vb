@@ -4,7 +4,6 @@
 
 Namespace Telerik.WinControls
     Public Enum ElementVisibility
-        Visible
         Collapsed
     End Enum
 End Namespace
@@ -31,10 +30,6 @@ Namespace Telerik.WinControls.UI
         Public Property BackColor As Color
         Public Property TextSeparatorVisibility As ElementVisibility
         Public Property AutoSize As Boolean
-
-        Public Overrides Function ToString() As String
-            Return Text
-        End Function
     End Class
 
     ' The items live in the underlying ListBox, which scrolls and repaints them.
