@@ -50,6 +50,56 @@ Public Class Tests
         Assert.Single(aStarted)
     End Sub
 
+    Private Function XdoTool(ByVal sArguments As String) As String
+        Using oXdoTool As Process = Process.Start(New ProcessStartInfo("xdotool", sArguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
+            Dim sOut As String = oXdoTool.StandardOutput.ReadToEnd()
+            oXdoTool.WaitForExit()
+            Return sOut.Trim()
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub Launcher_WithoutTheBooster_AsksAndOnNoEndsWithoutTheBrowser()
+        Dim sBuild As String = AppDomain.CurrentDomain.BaseDirectory
+        Dim sCopy As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        FileIO.FileSystem.CopyDirectory(sBuild, sCopy)
+        IO.File.Delete(IO.Path.Combine(sCopy, "RAM_Internet_Booster_Pro_Trial.exe"))
+        Dim sLog As String = IO.Path.Combine(sCopy, "xdg-open.log")
+        Dim oInfo As New ProcessStartInfo("mono", """" & IO.Path.Combine(sCopy, "RIBPRun.exe") & """") With {.UseShellExecute = False}
+        oInfo.EnvironmentVariables("PATH") = IO.Path.GetFullPath(IO.Path.Combine(sBuild, "..", "stubs")) & ":" & oInfo.EnvironmentVariables("PATH")
+        oInfo.EnvironmentVariables("XDG_OPEN_LOG") = sLog
+        Dim aBefore As List(Of Integer) = BoosterIds()
+        Try
+            Using oLauncher As Process = Process.Start(oInfo)
+                Try
+                    ' The question is a message box captioned with the launcher's product name.
+                    Dim sWindow As String = ""
+                    For iTry As Integer = 1 To 60
+                        sWindow = XdoTool("search --onlyvisible --name ^RIBPRun$").Split(ControlChars.Lf)(0)
+                        If sWindow <> "" OrElse oLauncher.HasExited Then Exit For
+                        Threading.Thread.Sleep(500)
+                    Next
+                    Assert.True(sWindow <> "", "the launcher did not ask")
+                    Threading.Thread.Sleep(1000)
+                    ' Focus starts on Yes; Tab moves it to No.
+                    XdoTool("key --window " & sWindow & " Tab space")
+                    Assert.True(oLauncher.WaitForExit(30000), "the launcher did not end")
+                    Assert.Equal(0, oLauncher.ExitCode)
+                Finally
+                    If Not oLauncher.HasExited Then oLauncher.Kill()
+                End Try
+            End Using
+            Dim aStarted As List(Of Integer) = BoosterIds().Except(aBefore).ToList()
+            For Each iId As Integer In aStarted
+                Process.GetProcessById(iId).Kill()
+            Next
+            Assert.Empty(aStarted)
+            Assert.True(Not IO.File.Exists(sLog) OrElse IO.File.ReadAllText(sLog) = "", "the browser was opened")
+        Finally
+            IO.Directory.Delete(sCopy, True)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub LoadProcesses_ListsRunningProcessesAndDropsEndedOnes()
         Using oChild As Process = Process.Start(New ProcessStartInfo("sleep", "60") With {.UseShellExecute = False})
