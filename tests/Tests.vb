@@ -34,6 +34,15 @@ Public Class Tests
         Return aIds
     End Function
 
+    ' The boosters started since aBefore was taken, killed so none outlives its test.
+    Private Function KillBoostersStartedSince(ByVal aBefore As List(Of Integer)) As List(Of Integer)
+        Dim aStarted As List(Of Integer) = BoosterIds().Except(aBefore).ToList()
+        For Each iId As Integer In aStarted
+            Process.GetProcessById(iId).Kill()
+        Next
+        Return aStarted
+    End Function
+
     <Fact>
     Public Sub Launcher_StartsTheBoosterBesideItAndEnds()
         Dim sBuild As String = AppDomain.CurrentDomain.BaseDirectory
@@ -43,11 +52,7 @@ Public Class Tests
             If Not bEnded Then oLauncher.Kill()
             Assert.True(bEnded, "the launcher did not end")
         End Using
-        Dim aStarted As List(Of Integer) = BoosterIds().Except(aBefore).ToList()
-        For Each iId As Integer In aStarted
-            Process.GetProcessById(iId).Kill()
-        Next
-        Assert.Single(aStarted)
+        Assert.Single(KillBoostersStartedSince(aBefore))
     End Sub
 
     Private Function XdoTool(ByVal sArguments As String) As String
@@ -89,11 +94,7 @@ Public Class Tests
                     If Not oLauncher.HasExited Then oLauncher.Kill()
                 End Try
             End Using
-            Dim aStarted As List(Of Integer) = BoosterIds().Except(aBefore).ToList()
-            For Each iId As Integer In aStarted
-                Process.GetProcessById(iId).Kill()
-            Next
-            Assert.Empty(aStarted)
+            Assert.Empty(KillBoostersStartedSince(aBefore))
             Assert.True(Not IO.File.Exists(sLog) OrElse IO.File.ReadAllText(sLog) = "", "the browser was opened")
         Finally
             IO.Directory.Delete(sCopy, True)
