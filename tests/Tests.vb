@@ -133,6 +133,16 @@ Public Class Tests
         Assert.NotNull(Main.LstBoxProcess.FindItem(OwnText))
         Assert.NotSame(oBefore, Main.LstBoxProcess.FindItem(OwnText))
         Assert.Equal(Main.LstBoxProcess.Items.Count, Main.ImgFileIcons.Images.Count)
+
+        ' A not-responding view that showed none finds some (on Mono no process responds): the
+        ' placeholder goes and they are counted.
+        Const sNone As String = "There are no process to be shown for the selected item."
+        Main.LstBoxProcess.Items.Clear()
+        Main.LstBoxProcess.Items.Add(New Telerik.WinControls.UI.RadListBoxItem With {.Text = sNone})
+        Pass(ModGenDec.TaskManager_Style.Not_Respodning)
+        Assert.Null(Main.LstBoxProcess.FindItem(sNone))
+        Assert.NotNull(Main.LstBoxProcess.FindItem(OwnText))
+        Assert.Equal("Processes: " & Main.LstBoxProcess.Items.Count, Main.lblProcessesCount.Text)
     End Sub
 
     <Fact>

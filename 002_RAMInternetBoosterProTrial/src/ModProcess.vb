@@ -103,8 +103,9 @@ Module ModProcess
                 FrmMain.lblProcessesCount.Text = "Processes: 0"
             End If
             ' Items(0) always exists here, because an empty list has just been given the
-            ' placeholder item; that placeholder skips the cleanup below.
-            If InStr(1, FrmMain.LstBoxProcess.Items.Item(0).Text, "There are no process to be shown for the selected item.") <= 0 Then
+            ' placeholder item; that placeholder alone skips the cleanup below, which removes it
+            ' once processes are listed beside it.
+            If FrmMain.LstBoxProcess.Items.Count > 1 OrElse InStr(1, FrmMain.LstBoxProcess.Items.Item(0).Text, "There are no process to be shown for the selected item.") <= 0 Then
 ' RemoveAt shifts later items down while the For bound stays fixed, so each removal restarts the
 ' scan from index 0.
 ReRemove:
