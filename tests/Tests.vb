@@ -112,11 +112,18 @@ Public Class Tests
             Assert.NotNull(Main.LstBoxProcess.FindItem(sChildText))
             Assert.Equal("Processes: " & Main.LstBoxProcess.Items.Count, Main.lblProcessesCount.Text)
 
+            Dim iImages As Integer = Main.ImgFileIcons.Images.Count
             oChild.Kill()
             oChild.WaitForExit()
             Pass(ModGenDec.TaskManager_Style.All)
             Assert.Null(Main.LstBoxProcess.FindItem(sChildText))
             Assert.Equal("Processes: " & Main.LstBoxProcess.Items.Count, Main.lblProcessesCount.Text)
+            ' A refresh adds an image only for each item it adds.
+            Dim iAdded As Integer = 0
+            For iIndex As Integer = 0 To Main.LstBoxProcess.Items.Count - 1
+                If Main.LstBoxProcess.Items(iIndex).ImageIndex >= iImages Then iAdded += 1
+            Next
+            Assert.Equal(iImages + iAdded, Main.ImgFileIcons.Images.Count)
         End Using
     End Sub
 

@@ -49,13 +49,6 @@ Module ModProcess
                     iMemUsage = CInt(clsProc.WorkingSet64 / 1024)
                 End Try
 
-                Try
-                    '-- try to get icons for the process (application)
-                    GetIcon(clsProc.MainModule.FileName)
-
-                Catch ex As Exception
-                    FrmMain.ImgFileIcons.Images.Add(My.Resources.window)
-                End Try
                 bStartTProc = False
                 Select Case TaskManagerStyle
                     Case ModGenDec.TaskManager_Style.All
@@ -73,8 +66,15 @@ Module ModProcess
                             LstBoxItem.TextSeparatorVisibility = Telerik.WinControls.ElementVisibility.Collapsed
                             LstBoxItem.DescriptionText = "Memory Usage: " & iMemUsage & "K, " & _
                                                          "Responding: " & clsProc.Responding & vbNewLine & vbNewLine
-                            ' Assumes this process's icon, or the fallback image, was the last one
-                            ' added to the image list during this pass.
+                            Try
+                                '-- try to get icons for the process (application)
+                                GetIcon(clsProc.MainModule.FileName)
+
+                            Catch ex As Exception
+                                FrmMain.ImgFileIcons.Images.Add(My.Resources.window)
+                            End Try
+                            ' This process's icon, or the fallback image, is the last one in the
+                            ' image list: it is added only with the process's new item.
                             LstBoxItem.ImageIndex = FrmMain.ImgFileIcons.Images.Count - 1
                             LstBoxItem.Tag = clsProc.ProcessName & "^^^^" & clsProc.Id
                             LstBoxItem.AutoSize = True
