@@ -11,12 +11,21 @@ Module ModProcess
         Dim aProcess() As System.Diagnostics.Process
         Dim bStartTProc As Boolean, bAccessDenied As Boolean
         Dim oProcToDelete As New Collection
+        Dim oProcInstances As New Dictionary(Of Integer, String)
         Dim iMemUsage As Integer, iProcessIndex As Integer
 
         bProcessCalculating = True
 
         Try
             aProcess = System.Diagnostics.Process.GetProcesses
+            ' Processes that share a name are the counter instances name, name#1, ...; the ID Process
+            ' counter tells which instance is which process.
+            Try
+                For Each oInstance As System.Diagnostics.InstanceData In New System.Diagnostics.PerformanceCounterCategory("Process").ReadCategory()("ID Process").Values
+                    If oInstance.InstanceName <> "_Total" Then oProcInstances(CInt(oInstance.RawValue)) = oInstance.InstanceName
+                Next
+            Catch ex As Exception
+            End Try
 
             Dim clsProc As System.Diagnostics.Process
             bSortProcess = False
@@ -33,7 +42,7 @@ Module ModProcess
                 bAccessDenied = False
                 Dim LstBoxItem As New Telerik.WinControls.UI.RadListBoxItem
                 Try
-                    PerfCounter = New System.Diagnostics.PerformanceCounter("Process", "Working Set - Private", clsProc.ProcessName)
+                    PerfCounter = New System.Diagnostics.PerformanceCounter("Process", "Working Set - Private", If(oProcInstances.ContainsKey(clsProc.Id), oProcInstances(clsProc.Id), clsProc.ProcessName))
                 Catch ex As Exception
                     bAccessDenied = True
                 End Try
