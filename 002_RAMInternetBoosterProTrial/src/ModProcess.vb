@@ -56,6 +56,8 @@ Module ModProcess
                     End If
                 Catch ex As Exception
                     iMemUsage = CInt(clsProc.WorkingSet64 / 1024)
+                Finally
+                    If Not bAccessDenied Then PerfCounter.Dispose()
                 End Try
 
                 bStartTProc = False
