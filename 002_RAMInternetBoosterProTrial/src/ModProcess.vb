@@ -10,7 +10,7 @@ Module ModProcess
         Dim PerfCounter As System.Diagnostics.PerformanceCounter
         Dim aProcess() As System.Diagnostics.Process
         Dim bStartTProc As Boolean, bAccessDenied As Boolean
-        Dim oProcToDelete As New Collection
+        Dim oProcSeen As New Collection
         Dim oProcInstances As New Dictionary(Of Integer, String)
         Dim iMemUsage As Integer, iProcessIndex As Integer
 
@@ -92,12 +92,12 @@ Module ModProcess
                             FrmMain.LstBoxProcess.Items.Add(LstBoxItem)
                             ' The key is name plus PID, so a program that restarts under a new PID
                             ' gets a new entry.
-                            oProcToDelete.Add(LstBoxItem.Text, LstBoxItem.Text)
+                            oProcSeen.Add(LstBoxItem.Text, LstBoxItem.Text)
                             bSortProcess = True
                         Else
                             LstBoxItemFinded.DescriptionText = "Memory Usage: " & iMemUsage & "K, " & _
                                                            "Responding: " & clsProc.Responding & vbNewLine & vbNewLine
-                            oProcToDelete.Add(LstBoxItemFinded.Text, LstBoxItemFinded.Text)
+                            oProcSeen.Add(LstBoxItemFinded.Text, LstBoxItemFinded.Text)
                         End If
                     Catch ex As Exception
                     End Try
@@ -121,9 +121,8 @@ Module ModProcess
 ' scan from index 0.
 ReRemove:
                 For iProcessIndex = 0 To FrmMain.LstBoxProcess.Items.Count - 1
-                    ' oProcToDelete holds the entries seen in this pass, so anything missing from
-                    ' it belongs to a program that has ended.
-                    If oProcToDelete.Contains(FrmMain.LstBoxProcess.Items(iProcessIndex).Text) = False Then
+                    ' An entry not seen in this pass belongs to a program that has ended.
+                    If oProcSeen.Contains(FrmMain.LstBoxProcess.Items(iProcessIndex).Text) = False Then
                         FrmMain.LstBoxProcess.Items.RemoveAt(iProcessIndex)
                         GoTo ReRemove
                     End If
