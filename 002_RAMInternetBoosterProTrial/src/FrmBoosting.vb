@@ -2,7 +2,7 @@ Imports Telerik.WinControls.Themes
 Imports Telerik.WinControls
 Public Class FrmBoosting
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub FrmBoosting_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Text = "RAM / Internet Booster Pro Trial v" + Application.ProductVersion
             lblBoostingRamStatus.Text = "Checking System Configuration"
